@@ -29,6 +29,13 @@ Public Class Casualty_BedStatus
     Protected WithEvents hdopdcode As Global.System.Web.UI.HtmlControls.HtmlInputHidden
     Protected WithEvents hdoutletname As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
+    ' Opens the bed-details table: the repeater's header renders it and its footer closes it.
+    Protected ReadOnly Property LeftPanelControlContent() As String
+        Get
+            Return "<table id=""tblBedDetails"" style=""width: 100%;"">"
+        End Get
+    End Property
+
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 

@@ -47,9 +47,9 @@ Namespace ASP
         End Sub
 
         Private Sub __RenderContent1(ByVal __w As System.Web.UI.HtmlTextWriter, ByVal parameterContainer As System.Web.UI.Control)
-            Me.WriteUTF8ResourceString(__w, 0, 7702, True)
+            Me.WriteUTF8ResourceString(__w, 250, 167, True)
             __w.Write(System.Web.HttpUtility.HtmlEncode(Session("CounterName")))
-            Me.WriteUTF8ResourceString(__w, 7702, 6404, True)
+            Me.WriteUTF8ResourceString(__w, 446, 8, True)
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -195,8 +195,13 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control7(ByVal __ctrl As System.Web.UI.Control)
-            Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(14106, 686, True))
+            __ctrl.SetRenderMethodDelegate(New System.Web.UI.RenderMethod(AddressOf Me.__Render__control7))
+        End Sub
+
+        Private Sub __Render__control7(ByVal __w As System.Web.UI.HtmlTextWriter, ByVal parameterContainer As System.Web.UI.Control)
+            Me.WriteUTF8ResourceString(__w, 2825, 41, True)
+            __w.Write(LeftPanelControlContent)
+            Me.WriteUTF8ResourceString(__w, 2894, 33, True)
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -411,13 +416,13 @@ Namespace ASP
             __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "    <div id=""divLoadStatus"" class=""divLoadStatus"" style=""display: none;"">" & vbCrLf & "        Refreshing....</div>" & vbCrLf & "    <div id=""dvMain"" style=""width: 100%;"">" & vbCrLf & "        "))
             buttonPanel = Me.__BuildControlUpdatePanel2()
             __parser.AddParsedSubObject(buttonPanel)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(14792, 1206, True))
+            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1267, 144, True))
             headerPanel = Me.__BuildControlUpdatePanel1()
             __parser.AddParsedSubObject(headerPanel)
             __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                </div>" & vbCrLf & "                <div class=""LGBorder"" style=""color: Black; width: 99.4%; margin-top: 5px; min-height: 280px;"">" & vbCrLf & "                    <div id=""DivBedDet"" style=""max-height: 215px; min-height: 215px;"">" & vbCrLf & "                        "))
             detailsPanel = Me.__BuildControlUpdatePanel3()
             __parser.AddParsedSubObject(detailsPanel)
-            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(15998, 1973, True))
+            __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8869, 327, True))
             hospitalList = Me.__BuildControlDdlHospital()
             __parser.AddParsedSubObject(hospitalList)
             __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                </td>" & vbCrLf & "            </tr>" & vbCrLf & "            <tr>" & vbCrLf & "                <td width=""20%"">" & vbCrLf & "                    Counter" & vbCrLf & "                </td>" & vbCrLf & "                <td>" & vbCrLf & "                    "))
