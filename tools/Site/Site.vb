@@ -9,7 +9,7 @@ Imports Npgsql
 ' src/, and nginx passing every request to it on a loopback port. Prints the page's address.
 Public Class Site
 
-    Public Const Port As Integer = 8080
+    Private Const Port As Integer = 8080
 
     Private Const FastCgiPort As Integer = 9000
 
