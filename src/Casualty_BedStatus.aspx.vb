@@ -67,8 +67,7 @@ Public Class Casualty_BedStatus
     Private Sub LoadHospital(ByVal Hocode As String)
 
         Dim objOpadvbl As New OPAdvanceBLL
-        Dim dt As New DataTable
-        dt = objOpadvbl.GetHospital(Hocode)
+        Dim dt As DataTable = objOpadvbl.GetHospital(Hocode)
         DdlHospital.DataSource = dt
         DdlHospital.DataTextField = "MHC_DESC"
         DdlHospital.DataValueField = "MH_CODE"
